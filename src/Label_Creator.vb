@@ -109,10 +109,10 @@ Public Class Label_Creator
             Return (strDestination)
         End Get
         Set(ByVal Value As String)
-            ' Make_Images joins Destination directly onto the file name, so it must end in a
-            ' backslash. An empty value becomes "\".
-            If Right(Value, 1) <> "\" Then
-                strDestination = Value & "\"
+            ' Make_Images joins Destination directly onto the file name, so it must end in the
+            ' platform's directory separator. An empty value becomes that separator alone.
+            If Right(Value, 1) <> IO.Path.DirectorySeparatorChar Then
+                strDestination = Value & IO.Path.DirectorySeparatorChar
             Else
                 strDestination = Value
             End If
