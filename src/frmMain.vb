@@ -594,7 +594,7 @@ Partial Public Class frmMain
         ' the file name from the title.
         Me.Text = "MibeLio Label Generator"
         'Copied From disposal of loaded xml file to be used as new create form
-        lstFont.Text = ""
+        lstFont.SelectedIndex = -1
         txtFontSize.Text = ""
         ' "Left" and "Center" are the same choices frmMain_Load selects by index.
         cmbAlignment.Text = "Left"
@@ -607,6 +607,7 @@ Partial Public Class frmMain
         chkTransparency.Checked = False
         chkSmoothing.Checked = False
         txtBaseImagePath.Text = ""
+        txtTextImage.Text = ""
         lblColor.BackColor = System.Drawing.ColorTranslator.FromHtml("#000000")
         lblBColor.BackColor = System.Drawing.ColorTranslator.FromHtml("#FFFFFF")
         txtWidth.Text = ""
@@ -619,6 +620,7 @@ Partial Public Class frmMain
         lblShadow.BackColor = System.Drawing.ColorTranslator.FromWin32(RGB(224, 224, 224))
         txtShadowOffset.Text = ""
         txtBaseImageOnPath.Text = ""
+        txtTextImageOn.Text = ""
         lblColorOn.BackColor = System.Drawing.ColorTranslator.FromHtml("#000000")
         lblBColorOn.BackColor = System.Drawing.ColorTranslator.FromHtml("#FFFFFF")
         txtWidthOn.Text = ""
