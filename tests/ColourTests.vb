@@ -2,7 +2,7 @@ Public Class ColourTests
     <Fact>
     Public Sub SwatchTakesTheChosenColourAndCancelKeepsIt()
         Using frm = OpenForm()
-            Dim swatches = {frm.lblColor, frm.lblBColor, frm.lblShadow, frm.lblColorOn, frm.lblBColorOn, frm.lblShadowOn}
+            Dim swatches = FormDriver.Swatches(frm)
             For i As Integer = 0 To 5
                 Dim chosen As Color = Color.FromArgb(10 + i, 20, 30)
                 Dim swatch As Label = swatches(i)

@@ -37,6 +37,10 @@ Module FormDriver
         AllControls(dlg).OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
     End Sub
 
+    Function Swatches(ByVal frm As Label_Generator.frmMain) As Label()
+        Return {frm.lblColor, frm.lblBColor, frm.lblShadow, frm.lblColorOn, frm.lblBColorOn, frm.lblShadowOn}
+    End Function
+
     ''' <summary>The colour swatches are labels, which have no PerformClick.</summary>
     Sub ClickLabel(ByVal lbl As Label)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lbl, {EventArgs.Empty})
@@ -67,12 +71,17 @@ Module FormDriver
         Return folder
     End Function
 
+    ''' <summary>The font and file type that the pixel tests draw with.</summary>
+    Sub UsePng(ByVal frm As Label_Generator.frmMain)
+        frm.lstFont.Text = "DejaVu Sans"
+        frm.txtFontSize.Text = "16"
+        frm.cmbImageType.Text = "png"
+    End Sub
+
     ''' <summary>Makes the png of label "Home" with the settings that setup gives the form.</summary>
     Function Draw(ByVal setup As Action(Of Label_Generator.frmMain)) As Bitmap
         Using frm As Label_Generator.frmMain = OpenForm()
-            frm.lstFont.Text = "DejaVu Sans"
-            frm.txtFontSize.Text = "16"
-            frm.cmbImageType.Text = "png"
+            UsePng(frm)
             setup(frm)
             Return New Bitmap(Path.Combine(CreateImages(frm, "Home"), "Home.png"))
         End Using

@@ -15,9 +15,7 @@ Public Class OnSetTests
     <Fact>
     Public Sub OnSetTakesTheOnSettingsAndTheOnSuffix()
         Using frm = OpenForm()
-            frm.lstFont.Text = "DejaVu Sans"
-            frm.txtFontSize.Text = "16"
-            frm.cmbImageType.Text = "png"
+            UsePng(frm)
             frm.txtFileSuffix.Text = "btn"
             OnLook(frm, frm.chkBoldOn, frm.chkUnderLineOn, frm.chkShadowOn, frm.lblColorOn, frm.lblBColorOn, frm.lblShadowOn, frm.txtShadowOffsetOn, frm.txtWidthOn, frm.txtHeightOn)
             Dim folder As String = CreateImages(frm, "Home")

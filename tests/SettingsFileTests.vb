@@ -1,8 +1,4 @@
 Public Class SettingsFileTests
-    Private Function Swatches(ByVal frm As Label_Generator.frmMain) As Label()
-        Return {frm.lblColor, frm.lblBColor, frm.lblShadow, frm.lblColorOn, frm.lblBColorOn, frm.lblShadowOn}
-    End Function
-
     Private Function Boxes(ByVal frm As Label_Generator.frmMain) As IEnumerable(Of TextBox)
         Return AllControls(frm).OfType(Of TextBox)().Where(Function(b) b.Name.StartsWith("txt") AndAlso b IsNot frm.txtAdd)
     End Function
