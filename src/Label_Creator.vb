@@ -237,6 +237,8 @@ Public Class Label_Creator
         base_gfx = Graphics.FromImage(baseImage)
         base_gfx.FillRectangle(base_br, 0, 0, lngWidth, lngHeight)
         base_gfx.Save()
+        base_gfx.Dispose()
+        base_br.Dispose()
         base_br = Nothing
         base_gfx = Nothing
     End Function
@@ -345,6 +347,8 @@ Public Class Label_Creator
                     lngPos = (lngLabelWidth) - (CInt(txtSize.Width / 2) + lngMargin)
                 End If
             End If
+            txt_gfx.Dispose()
+            newImage.Dispose()
 
             If strImageType <> "gif" Then
                 ' The base image is stretched to the label width. It is then redrawn at its own
@@ -385,7 +389,12 @@ Public Class Label_Creator
             End If
             'save the new general message image
             newImage.Save(strDestination & strFilePrefix & PrepFileName(arrLabels(z)) & strFileSuffix & "." & strImageType, imageEncoder, encParams)
+            txt_gfx.Dispose()
+            newImage.Dispose()
         Next
+        txt_font.Dispose()
+        c_br.Dispose()
+        sh_br.Dispose()
         fnt_style = Nothing
         imageEncoder = Nothing
         c_br = Nothing

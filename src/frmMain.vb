@@ -102,16 +102,17 @@ Partial Public Class frmMain
             odb_conn = New OdbcConnection(txtDataSource.Text)
             odb_cmd = New OdbcCommand(txtSQL.Text, odb_conn)
             odb_conn.Open()
-            odb_read = odb_cmd.ExecuteReader
             Try
+                odb_read = odb_cmd.ExecuteReader
                 Do While odb_read.Read
-                    ' Only the first column of each row is read, as a string.
-                    Labels = Labels & odb_read.GetString(0) & vbTab
+                    ' Only the first column of each row is read, as a string; a row where it is
+                    ' NULL gives no label.
+                    If Not odb_read.IsDBNull(0) Then Labels = Labels & odb_read.GetString(0) & vbTab
                 Loop
             Finally
-                ' Closing in Finally releases the reader and connection even when reading a row
-                ' throws.
-                odb_read.Close()
+                ' Closing in Finally releases the reader and connection even when the SQL or
+                ' reading a row throws.
+                If Not odb_read Is Nothing Then odb_read.Close()
                 odb_conn.Close()
             End Try
         End If
@@ -346,9 +347,9 @@ Partial Public Class frmMain
         'Load Source Image
         XML = XML & "<image>" & vbCrLf
         'Base Image Path 
-        XML = XML & "<path>" & txtBaseImagePath.Text & "</path>" & vbCrLf
+        XML = XML & "<path>" & System.Web.HttpUtility.HtmlEncode(txtBaseImagePath.Text) & "</path>" & vbCrLf
         'Text Image Path
-        XML = XML & "<textpath>" & txtTextImage.Text & "</textpath>" & vbCrLf
+        XML = XML & "<textpath>" & System.Web.HttpUtility.HtmlEncode(txtTextImage.Text) & "</textpath>" & vbCrLf
         'Font Color 
         XML = XML & "<color>" & System.Drawing.ColorTranslator.ToHtml(lblColor.BackColor) & "</color>" & vbCrLf
         'Back Color 
@@ -371,9 +372,9 @@ Partial Public Class frmMain
         'Load On Source Image
         XML = XML & "<image_on>" & vbCrLf
         'Base Image Path 
-        XML = XML & "<path>" & txtBaseImageOnPath.Text & "</path>" & vbCrLf
+        XML = XML & "<path>" & System.Web.HttpUtility.HtmlEncode(txtBaseImageOnPath.Text) & "</path>" & vbCrLf
         'Text Image Path
-        XML = XML & "<textpath>" & txtTextImageOn.Text & "</textpath>" & vbCrLf
+        XML = XML & "<textpath>" & System.Web.HttpUtility.HtmlEncode(txtTextImageOn.Text) & "</textpath>" & vbCrLf
         'Font Color 
         XML = XML & "<color>" & System.Drawing.ColorTranslator.ToHtml(lblColorOn.BackColor) & "</color>" & vbCrLf
         'Back Color 
@@ -395,27 +396,28 @@ Partial Public Class frmMain
         XML = XML & "</image_on>" & vbCrLf
         XML = XML & "<labels>" & vbCrLf
         For i = 0 To lstStrings.Items.Count - 1
-            ' Only "&" is escaped in labels; InnerText on load turns "&amp;" back into "&".
-            XML = XML & "<label>" & Replace(lstStrings.Items.Item(i), "&", "&amp;") & "</label>" & vbCrLf
+            ' Labels, paths, the DSN, prefix and suffix are escaped like the SQL below; InnerText on
+            ' load decodes them.
+            XML = XML & "<label>" & System.Web.HttpUtility.HtmlEncode(lstStrings.Items.Item(i)) & "</label>" & vbCrLf
         Next
         XML = XML & "</labels>" & vbCrLf
         XML = XML & "<sql>" & vbCrLf
         'DSN
-        XML = XML & "<sql_dsn>" & txtDataSource.Text & "</sql_dsn>" & vbCrLf
+        XML = XML & "<sql_dsn>" & System.Web.HttpUtility.HtmlEncode(txtDataSource.Text) & "</sql_dsn>" & vbCrLf
         ' HtmlEncode lets the SQL hold <, >, & and quotes; InnerText decodes them again on load.
         XML = XML & "<sql_string>" & System.Web.HttpUtility.HtmlEncode(txtSQL.Text) & "</sql_string>" & vbCrLf
         XML = XML & "</sql>" & vbCrLf
         XML = XML & "<destination>" & vbCrLf
-        XML = XML & "<destination_folder>" & txtDestination.Text & "</destination_folder>" & vbCrLf
+        XML = XML & "<destination_folder>" & System.Web.HttpUtility.HtmlEncode(txtDestination.Text) & "</destination_folder>" & vbCrLf
         XML = XML & "<image_type>" & cmbImageType.Text & "</image_type>" & vbCrLf
-        XML = XML & "<file_prefix>" & txtFilePrefix.Text & "</file_prefix>" & vbCrLf
-        XML = XML & "<file_suffix>" & txtFileSuffix.Text & "</file_suffix>" & vbCrLf
+        XML = XML & "<file_prefix>" & System.Web.HttpUtility.HtmlEncode(txtFilePrefix.Text) & "</file_prefix>" & vbCrLf
+        XML = XML & "<file_suffix>" & System.Web.HttpUtility.HtmlEncode(txtFileSuffix.Text) & "</file_suffix>" & vbCrLf
         XML = XML & "</destination>" & vbCrLf
         XML = XML & "</image_setup>"
         'Show Dialog Box
-        SaveFileDialog1.ShowDialog()
-        ' File.CreateText replaces any existing file of that name; an empty FileName writes
-        ' nothing.
+        ' Cancel writes nothing. File.CreateText replaces any existing file of that name; an empty
+        ' FileName writes nothing.
+        If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
         Dim FILE_NAME As String = SaveFileDialog1.FileName
         If FILE_NAME <> "" Then
             Dim objReader As StreamWriter
@@ -434,7 +436,7 @@ Partial Public Class frmMain
         ' file.
         XMLDoc.XmlResolver = Nothing
         'Show Dialog Box
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
         If OpenFileDialog1.FileName <> "" Then
             ' The list is cleared before the file is parsed, so a file that fails to load still
             ' leaves it empty while every other control keeps its value.
@@ -596,7 +598,7 @@ Partial Public Class frmMain
         'Copied From disposal of loaded xml file to be used as new create form
         lstFont.SelectedIndex = -1
         txtFontSize.Text = ""
-        ' "Left" and "Center" are the same choices frmMain_Load selects by index.
+        ' "Left", "Center" and "gif" are the same choices frmMain_Load selects by index.
         cmbAlignment.Text = "Left"
         txtMargin.Text = "5"
         cmbVAlignment.Text = "Center"
@@ -632,7 +634,7 @@ Partial Public Class frmMain
         txtShadowOffsetOn.Text = ""
         lstStrings.Items.Clear()
         txtDestination.Text = ""
-        cmbImageType.Text = ""
+        cmbImageType.Text = "gif"
         txtFilePrefix.Text = ""
         txtFileSuffix.Text = ""
     End Sub

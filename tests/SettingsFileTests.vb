@@ -21,7 +21,10 @@ Public Class SettingsFileTests
         frm.cmbAlignment.Text = "Right"
         frm.cmbVAlignment.Text = "Top"
         frm.cmbImageType.Text = "png"
-        frm.lstStrings.Items.AddRange({"Home", "Q&A"})
+        For Each box In {frm.txtBaseImagePath, frm.txtTextImage, frm.txtBaseImageOnPath, frm.txtTextImageOn, frm.txtDataSource, frm.txtDestination, frm.txtFilePrefix, frm.txtFileSuffix}
+            box.Text &= " & <"
+        Next
+        frm.lstStrings.Items.AddRange({"Home", "Q&A", "<Back"})
     End Sub
 
     Private Function Settings(ByVal frm As Label_Generator.frmMain) As String()
@@ -56,6 +59,28 @@ Public Class SettingsFileTests
     End Sub
 
     <Fact>
+    Public Sub CancellingSaveOrOpenKeepsTheFileAndTheEdits()
+        Dim setup As String = Path.Combine(NewFolder(), "setup.xml")
+        Using frm = OpenForm()
+            frm.lstStrings.Items.Add("Home")
+            WithDialog(AddressOf frm.mnuSave.PerformClick, Sub(dlg)
+                                                               TypeFileName(dlg, setup)
+                                                               Press(dlg, "Save")
+                                                           End Sub)
+            WithDialog(AddressOf frm.mnuOpen.PerformClick, Sub(dlg)
+                                                               TypeFileName(dlg, setup)
+                                                               Press(dlg, "Open")
+                                                           End Sub)
+            Dim written As String = File.ReadAllText(setup)
+            frm.lstStrings.Items.Add("About")
+            WithDialog(AddressOf frm.mnuSave.PerformClick, Sub(dlg) Press(dlg, "Cancel"))
+            Assert.Equal(written, File.ReadAllText(setup))
+            WithDialog(AddressOf frm.mnuOpen.PerformClick, Sub(dlg) Press(dlg, "Cancel"))
+            Assert.Equal({"About", "Home"}, frm.lstStrings.Items.Cast(Of String)())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NewResetsEverySetting()
         Using frm = OpenForm()
             Dim title As String = frm.Text
@@ -66,9 +91,10 @@ Public Class SettingsFileTests
             Assert.DoesNotContain(AllControls(frm).OfType(Of CheckBox)(), Function(c) c.Checked)
             Dim grey As Color = Color.FromArgb(224, 224, 224)
             Assert.Equal({Color.Black, Color.White, grey, Color.Black, Color.White, grey}.Select(Function(c) c.ToArgb()), Swatches(frm).Select(Function(s) s.BackColor.ToArgb()))
-            Assert.Equal({"", "Left", "Center", ""}, {frm.lstFont.Text, frm.cmbAlignment.Text, frm.cmbVAlignment.Text, frm.cmbImageType.Text})
+            Assert.Equal({"", "Left", "Center", "gif"}, {frm.lstFont.Text, frm.cmbAlignment.Text, frm.cmbVAlignment.Text, frm.cmbImageType.Text})
             Assert.Empty(frm.lstStrings.Items)
             Assert.Equal(title, frm.Text)
+            Assert.True(File.Exists(Path.Combine(CreateImages(frm, "Home"), "Home.gif")))
         End Using
     End Sub
 End Class

@@ -9,10 +9,10 @@ Public Class SqlLabelsTests
             Using create As New OdbcCommand("CREATE TABLE pages (name TEXT, rank INTEGER)", conn)
                 create.ExecuteNonQuery()
             End Using
-            For Each name In {"News", "Contact"}
+            For Each name As Object In {"News", "Contact", DBNull.Value}
                 Using insert As New OdbcCommand("INSERT INTO pages (name, rank) VALUES (?, ?)", conn)
                     insert.Parameters.AddWithValue("name", name)
-                    insert.Parameters.AddWithValue("rank", name.Length)
+                    insert.Parameters.AddWithValue("rank", 1)
                     insert.ExecuteNonQuery()
                 End Using
             Next
