@@ -6,15 +6,8 @@ Public Class FindTests
             Dim boxes = {frm.txtBaseImagePath, frm.txtBaseImageOnPath, frm.txtTextImage, frm.txtTextImageOn}
             Dim chosen = boxes.Select(Function(b) SolidImage(Color.Yellow, 4, 4)).ToArray()
             For i As Integer = 0 To 3
-                Dim file As String = chosen(i)
-                WithDialog(AddressOf finds(i).PerformClick, Sub(dlg)
-                                                                TypeFileName(dlg, file)
-                                                                Press(dlg, "Open")
-                                                            End Sub)
-                WithDialog(AddressOf finds(i).PerformClick, Sub(dlg)
-                                                                TypeFileName(dlg, chosen(0))
-                                                                Press(dlg, "Cancel")
-                                                            End Sub)
+                ChooseFile(AddressOf finds(i).PerformClick, chosen(i), "Open")
+                ChooseFile(AddressOf finds(i).PerformClick, chosen(0), "Cancel")
             Next
             Assert.Equal(chosen, boxes.Select(Function(b) b.Text))
         End Using

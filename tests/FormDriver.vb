@@ -28,9 +28,12 @@ Module FormDriver
         tmr.Dispose()
     End Sub
 
-    ''' <summary>Types into the file name box of an open file dialog.</summary>
-    Sub TypeFileName(ByVal dlg As Form, ByVal file As String)
-        AllControls(dlg).OfType(Of ComboBox)().Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+    ''' <summary>Runs click, types file into the file dialog it opens and presses button.</summary>
+    Sub ChooseFile(ByVal click As Action, ByVal file As String, ByVal button As String)
+        WithDialog(click, Sub(dlg)
+                              AllControls(dlg).OfType(Of ComboBox)().Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                              Press(dlg, button)
+                          End Sub)
     End Sub
 
     Sub Press(ByVal dlg As Form, ByVal button As String)
