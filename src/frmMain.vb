@@ -431,7 +431,7 @@ Partial Public Class frmMain
     Private Sub mnuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpen.Click
         Dim i As Integer 'index 
         Dim XMLDoc As New System.Xml.XmlDocument
-        Dim MyNoeds As XmlNodeList
+        Dim MyNodes As XmlNodeList
         ' With no resolver, loading does not fetch DTDs or other external resources named in the
         ' file.
         XMLDoc.XmlResolver = Nothing
@@ -445,46 +445,46 @@ Partial Public Class frmMain
             'Load the text values in the text element of xml document
             'These values are in there respective form items, so instead
             'of listing them all twice I list them one as to avoid getting confused.
-            MyNoeds = XMLDoc.GetElementsByTagName("text")
+            MyNodes = XMLDoc.GetElementsByTagName("text")
             ' Only the first <text> element is read. Child tags may come in any order; unknown
             ' tags are skipped and missing ones leave the control as it was.
-            For i = 0 To MyNoeds.Item(0).ChildNodes.Count - 1
+            For i = 0 To MyNodes.Item(0).ChildNodes.Count - 1
                 Dim TagName As String
-                TagName = MyNoeds.Item(0).ChildNodes(i).Name
+                TagName = MyNodes.Item(0).ChildNodes(i).Name
                 Select Case TagName
                     Case "font_family"
                         ' An empty font, alignment or V alignment keeps the current choice rather
                         ' than blanking the drop-down.
-                        If MyNoeds.Item(0).ChildNodes(i).InnerText <> "" Then lstFont.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        If MyNodes.Item(0).ChildNodes(i).InnerText <> "" Then lstFont.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "font_size"
-                        txtFontSize.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtFontSize.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "alignment"
-                        If MyNoeds.Item(0).ChildNodes(i).InnerText <> "" Then cmbAlignment.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        If MyNodes.Item(0).ChildNodes(i).InnerText <> "" Then cmbAlignment.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "margin"
-                        txtMargin.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtMargin.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "valignment"
-                        If MyNoeds.Item(0).ChildNodes(i).InnerText <> "" Then cmbVAlignment.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        If MyNodes.Item(0).ChildNodes(i).InnerText <> "" Then cmbVAlignment.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "vmargin"
-                        txtTopMargin.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtTopMargin.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "autosize"
                         ' Assigning the text converts "True" or "False" to Boolean, which is the
                         ' form Save writes.
-                        chkAutoSize.Checked = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        chkAutoSize.Checked = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "transparency"
-                        chkTransparency.Checked = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        chkTransparency.Checked = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "smoothing"
-                        chkSmoothing.Checked = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        chkSmoothing.Checked = MyNodes.Item(0).ChildNodes(i).InnerText
                 End Select
             Next
-            MyNoeds = XMLDoc.GetElementsByTagName("sql")
-            For i = 0 To MyNoeds.Item(0).ChildNodes.Count - 1
+            MyNodes = XMLDoc.GetElementsByTagName("sql")
+            For i = 0 To MyNodes.Item(0).ChildNodes.Count - 1
                 Dim TagName As String
-                TagName = MyNoeds.Item(0).ChildNodes(i).Name
+                TagName = MyNodes.Item(0).ChildNodes(i).Name
                 Select Case TagName
                     Case "sql_dsn"
-                        txtDataSource.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtDataSource.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "sql_string"
-                        txtSQL.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtSQL.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                 End Select
             Next
             'Load Source 
@@ -492,68 +492,68 @@ Partial Public Class frmMain
             'It would be best to only call the form elements once
             'rather than seperatly, but that just doesn't seem as
             'clean as this method.
-            MyNoeds = XMLDoc.GetElementsByTagName("image")
+            MyNodes = XMLDoc.GetElementsByTagName("image")
             ' GetElementsByTagName matches whole names, so "image" does not pick up "image_on";
             ' both hold a <path> and <color>, which is why each section is read through its own
             ' parent.
-            For i = 0 To MyNoeds.Item(0).ChildNodes.Count - 1
+            For i = 0 To MyNodes.Item(0).ChildNodes.Count - 1
                 Dim TagName As String
-                TagName = MyNoeds.Item(0).ChildNodes(i).Name
+                TagName = MyNodes.Item(0).ChildNodes(i).Name
                 Select Case TagName
                     Case "path"
-                        txtBaseImagePath.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtBaseImagePath.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "textpath"
                         'Load the text image path for the image
-                        txtTextImage.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtTextImage.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "color"
-                        lblColor.BackColor = System.Drawing.ColorTranslator.FromHtml(MyNoeds.Item(0).ChildNodes(i).InnerText)
+                        lblColor.BackColor = System.Drawing.ColorTranslator.FromHtml(MyNodes.Item(0).ChildNodes(i).InnerText)
                     Case "width"
-                        txtWidth.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtWidth.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "height"
-                        txtHeight.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtHeight.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "backcolor"
-                        lblBColor.BackColor = System.Drawing.ColorTranslator.FromHtml(MyNoeds.Item(0).ChildNodes(i).InnerText)
+                        lblBColor.BackColor = System.Drawing.ColorTranslator.FromHtml(MyNodes.Item(0).ChildNodes(i).InnerText)
                     Case "bold"
-                        chkBold.Checked = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        chkBold.Checked = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "underline"
-                        chkUnderLine.Checked = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        chkUnderLine.Checked = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "shadow"
-                        chkShadow.Checked = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        chkShadow.Checked = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "shadowcolor"
-                        lblShadow.BackColor = System.Drawing.ColorTranslator.FromHtml(MyNoeds.Item(0).ChildNodes(i).InnerText)
+                        lblShadow.BackColor = System.Drawing.ColorTranslator.FromHtml(MyNodes.Item(0).ChildNodes(i).InnerText)
                     Case "shadowoffset"
-                        txtShadowOffset.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtShadowOffset.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                 End Select
             Next
             'Load On Source 
             'Load the values in the image_on element of xml document
-            MyNoeds = XMLDoc.GetElementsByTagName("image_on")
-            For i = 0 To MyNoeds.Item(0).ChildNodes.Count - 1
+            MyNodes = XMLDoc.GetElementsByTagName("image_on")
+            For i = 0 To MyNodes.Item(0).ChildNodes.Count - 1
                 Dim TagName As String
-                TagName = MyNoeds.Item(0).ChildNodes(i).Name
+                TagName = MyNodes.Item(0).ChildNodes(i).Name
                 Select Case TagName
                     Case "path"
-                        txtBaseImageOnPath.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtBaseImageOnPath.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "textpath"
-                        txtTextImageOn.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtTextImageOn.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "color"
-                        lblColorOn.BackColor = System.Drawing.ColorTranslator.FromHtml(MyNoeds.Item(0).ChildNodes(i).InnerText)
+                        lblColorOn.BackColor = System.Drawing.ColorTranslator.FromHtml(MyNodes.Item(0).ChildNodes(i).InnerText)
                     Case "width"
-                        txtWidthOn.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtWidthOn.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "height"
-                        txtHeightOn.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtHeightOn.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "backcolor"
-                        lblBColorOn.BackColor = System.Drawing.ColorTranslator.FromHtml(MyNoeds.Item(0).ChildNodes(i).InnerText)
+                        lblBColorOn.BackColor = System.Drawing.ColorTranslator.FromHtml(MyNodes.Item(0).ChildNodes(i).InnerText)
                     Case "bold"
-                        chkBoldOn.Checked = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        chkBoldOn.Checked = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "underline"
-                        chkUnderLineOn.Checked = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        chkUnderLineOn.Checked = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "shadow"
-                        chkShadowOn.Checked = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        chkShadowOn.Checked = MyNodes.Item(0).ChildNodes(i).InnerText
                     Case "shadowcolor"
-                        lblShadowOn.BackColor = System.Drawing.ColorTranslator.FromHtml(MyNoeds.Item(0).ChildNodes(i).InnerText)
+                        lblShadowOn.BackColor = System.Drawing.ColorTranslator.FromHtml(MyNodes.Item(0).ChildNodes(i).InnerText)
                     Case "shadowoffset"
-                        txtShadowOffsetOn.Text = MyNoeds.Item(0).ChildNodes(i).InnerText
+                        txtShadowOffsetOn.Text = MyNodes.Item(0).ChildNodes(i).InnerText
                 End Select
             Next
             'Load the labels for the image
@@ -562,11 +562,11 @@ Partial Public Class frmMain
             'so to add the items we have to add
             'the items to the list box in the again
             'GUI.
-            MyNoeds = XMLDoc.GetElementsByTagName("labels")
-            For i = 0 To MyNoeds.Item(0).ChildNodes.Count - 1
+            MyNodes = XMLDoc.GetElementsByTagName("labels")
+            For i = 0 To MyNodes.Item(0).ChildNodes.Count - 1
                 ' Each child's InnerText becomes one list entry, and the sorted list reorders them
                 ' alphabetically.
-                lstStrings.Items.Add(MyNoeds.Item(0).ChildNodes(i).InnerText)
+                lstStrings.Items.Add(MyNodes.Item(0).ChildNodes(i).InnerText)
             Next
             ' These four are found by tag name anywhere in the document, not only under
             ' <destination>, and only the first match is used.
@@ -643,10 +643,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this handles the normal set's shadow swatch.
-    ''' </summary>
-    Private Sub lblShadowOn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblShadow.Click
+    Private Sub lblShadow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblShadow.Click
         Dim Dialog_Result As System.Windows.Forms.DialogResult
         Dialog_Result = ColorDialog1.ShowDialog()
         If Dialog_Result = Windows.Forms.DialogResult.Cancel Then
@@ -656,10 +653,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this handles the On set's shadow swatch.
-    ''' </summary>
-    Private Sub Label6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblShadowOn.Click
+    Private Sub lblShadowOn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblShadowOn.Click
         Dim Dialog_Result As System.Windows.Forms.DialogResult
         Dialog_Result = ColorDialog1.ShowDialog()
         If Dialog_Result = Windows.Forms.DialogResult.Cancel Then
