@@ -28,12 +28,12 @@ Public Class Label_Creator
 
     Property Labels() As String
         Get
-            Return ((Join(arrLabels, vbTab)))
+            Return Join(arrLabels, vbTab)
         End Get
         Set(ByVal Value As String)
             ' Labels are tab-separated. An empty string yields a single empty label, which still
             ' produces a file.
-            arrLabels = ((Split(Value, vbTab)))
+            arrLabels = Split(Value, vbTab)
         End Set
     End Property
     Property FontName() As String
@@ -176,7 +176,7 @@ Public Class Label_Creator
     End Property
     Property ShadowOffset() As Integer
         Get
-            Return ((intShadowOffset))
+            Return (intShadowOffset)
         End Get
         Set(ByVal Value As Integer)
             intShadowOffset = Value
@@ -267,7 +267,6 @@ Public Class Label_Creator
         Dim encParams As EncoderParameters
         Dim imageEncoder As ImageCodecInfo = Nothing
         Dim txtFmt As StringFormat = New StringFormat()
-        Dim c1 As System.Drawing.Color
         Dim txtSize As SizeF
 
         If IsNothing(textImage) Then
@@ -344,7 +343,7 @@ Public Class Label_Creator
                     lngPos = CInt(txtSize.Width / 2) + lngMargin
                 ElseIf labelAlignment = "Right" Then
                     ' This mirrors the left case from the right edge of the label width.
-                    lngPos = (lngLabelWidth) - (CInt(txtSize.Width / 2) + lngMargin)
+                    lngPos = lngLabelWidth - (CInt(txtSize.Width / 2) + lngMargin)
                 End If
             End If
             txt_gfx.Dispose()
@@ -407,17 +406,17 @@ Public Class Label_Creator
         ' Characters not allowed in Windows file names, plus # and &, become underscores, with
         ' trimming at each step. "Q&A: Help?" gives "Q_A_ Help_". Labels that map to the same name
         ' overwrite each other's file.
-        PrepFileName = Trim(Replace(strFileName, ("/"), "_"))
-        PrepFileName = Trim(Replace(PrepFileName, ("\"), "_"))
-        PrepFileName = Trim(Replace(PrepFileName, ("<"), "_"))
-        PrepFileName = Trim(Replace(PrepFileName, (">"), "_"))
-        PrepFileName = Trim(Replace(PrepFileName, ("*"), "_"))
-        PrepFileName = Trim(Replace(PrepFileName, ("?"), "_"))
-        PrepFileName = Trim(Replace(PrepFileName, ("|"), "_"))
-        PrepFileName = Trim(Replace(PrepFileName, (""""), "_"))
-        PrepFileName = Trim(Replace(PrepFileName, (":"), "_"))
-        PrepFileName = Trim(Replace(PrepFileName, ("#"), "_"))
-        PrepFileName = Trim(Replace(PrepFileName, ("&"), "_"))
+        PrepFileName = Trim(Replace(strFileName, "/", "_"))
+        PrepFileName = Trim(Replace(PrepFileName, "\", "_"))
+        PrepFileName = Trim(Replace(PrepFileName, "<", "_"))
+        PrepFileName = Trim(Replace(PrepFileName, ">", "_"))
+        PrepFileName = Trim(Replace(PrepFileName, "*", "_"))
+        PrepFileName = Trim(Replace(PrepFileName, "?", "_"))
+        PrepFileName = Trim(Replace(PrepFileName, "|", "_"))
+        PrepFileName = Trim(Replace(PrepFileName, """", "_"))
+        PrepFileName = Trim(Replace(PrepFileName, ":", "_"))
+        PrepFileName = Trim(Replace(PrepFileName, "#", "_"))
+        PrepFileName = Trim(Replace(PrepFileName, "&", "_"))
     End Function
 
 End Class
