@@ -276,10 +276,9 @@ Public Class Label_Creator
         End If
 
         Dim fnt_style As System.Drawing.FontStyle = FontStyle.Regular
-        ' Bold is flag 1 and Underline is flag 4, so adding each at most once forms the combined
-        ' style. Both together give 5.
-        If boolBold Then fnt_style += 1
-        If boolUnderLine Then fnt_style += 4
+        ' Bold and Underline are flags, so each adds to the combined style.
+        If boolBold Then fnt_style += FontStyle.Bold
+        If boolUnderLine Then fnt_style += FontStyle.Underline
 
         Dim txt_font As New System.Drawing.Font(strFontName, lngFontSize, fnt_style)
 
@@ -349,13 +348,9 @@ Public Class Label_Creator
             txt_gfx.Dispose()
             newImage.Dispose()
 
-            If strImageType <> "gif" Then
-                ' The base image is stretched to the label width. It is then redrawn at its own
-                ' size over the stretched copy.
-                newImage = New Bitmap(baseImage, lngLabelWidth, baseImage.Height)
-            Else
-                newImage = New Bitmap(baseImage, lngLabelWidth, baseImage.Height)
-            End If
+            ' The base image is stretched to the label width. It is then redrawn at its own
+            ' size over the stretched copy.
+            newImage = New Bitmap(baseImage, lngLabelWidth, baseImage.Height)
 
             txt_gfx = Graphics.FromImage(newImage)
 
@@ -364,10 +359,10 @@ Public Class Label_Creator
 
             'Set smoothing options
             If boolSmoothing Then
-                txt_gfx.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit    '5
+                txt_gfx.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
                 txt_gfx.SmoothingMode = Drawing.Drawing2D.SmoothingMode.HighQuality
             Else
-                txt_gfx.TextRenderingHint = Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit    '1
+                txt_gfx.TextRenderingHint = Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit
                 txt_gfx.SmoothingMode = Drawing.Drawing2D.SmoothingMode.None
             End If
 
